@@ -809,6 +809,24 @@ Public Class Tallerix
         Return Memory.WriteEEpromPage(&H80, buf)
     End Function
     ''' <summary>
+    ''' Get the Status report of the TALLERIX
+    ''' </summary>
+    ''' <param name="status">Out Structure</param>
+    ''' <returns>True:OK False:Error</returns>
+    ''' <remarks>status is left as it was when there is no device or no reply</remarks>
+    Public Function GetStatus(ByRef status As DeviceStatus) As Boolean
+        If Hid Is Nothing Then Return False
+        ' 65-byte report: byte 0 is the report ID 0 and byte 1 is command 5. The reply is the
+        ' status report itself.
+        Dim buf(64) As Byte
+        buf(1) = 5
+        If Not Hid.Write(buf) Then Return False
+        Dim reply As Byte() = Hid.Read().Data
+        If reply Is Nothing OrElse reply.Length < 65 Then Return False
+        status = New DeviceStatus(reply)
+        Return True
+    End Function
+    ''' <summary>
     ''' Read-only view of a 64-byte status report. The constructor rejects Nothing or shorter
     ''' arrays. It keeps a reference to the caller's array, so later changes to that array show
     ''' through.
