@@ -147,6 +147,15 @@ Friend NotInheritable Class RingList
 
     End Function
 
+    ''' <summary>
+    ''' The rows as the library's ring users, in list order.
+    ''' </summary>
+    ReadOnly Property Users As Tallerix6lib.Tallerix.Users()
+        Get
+            Return Phonebook.Select(Function(p) New Tallerix6lib.Tallerix.Users(p.PhoneNumber, p.Name)).ToArray
+        End Get
+    End Property
+
     Public Sub ClearAllEntries()
         pe.Clear()
         ListView1.Items.Clear()
