@@ -1,0 +1,79 @@
+Imports System.Text
+' The tests share the TALLERIX_DEVICE variable and the program's settings, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Form1 shown as the program shows it, over an emulated device whose image starts as a copy of
+''' factorydefault.bin. Dialogs the jobs open are answered from here: a file dialog gets FileName,
+''' the others are closed, and each one's caption is kept in Dialogs.
+''' </summary>
+Friend Class Session
+    Implements IDisposable
+    Friend ReadOnly Image As String = Path.GetTempFileName()
+    Friend ReadOnly Dialogs As New List(Of String)
+    Friend FileName As String
+    Friend Form As Form1
+    Private WithEvents answer As New Timer With {.Interval = 200}
+
+    Friend Sub New(Optional ByVal plugged As Boolean = True, Optional ByVal language As String = "/en")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "factorydefault.bin"), Image, True)
+        If Not plugged Then File.Delete(Image)
+        Environment.SetEnvironmentVariable("TALLERIX_DEVICE", Image)
+        Global.smsbm21tab.My.MySettingsProperty.Settings.Localized = language
+        Form = New Form1
+        Form.Show()
+        answer.Start()
+        If plugged Then WaitRead()
+    End Sub
+
+    ''' <summary>
+    ''' Waits until the device's configuration has been read into the tabs.
+    ''' </summary>
+    Friend Sub WaitRead()
+        Assert.True(Pump(Function() Form.PanelPrincipale.Visible AndAlso Form.ButtonRead.Visible))
+    End Sub
+
+    Friend Function Pump(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 20) As Boolean
+        Dim limit As Date = Now.AddSeconds(seconds)
+        Do Until done() OrElse Now > limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return done()
+    End Function
+
+    Friend Function Page(ByVal address As Integer, Optional ByVal length As Integer = 64) As Byte()
+        Return File.ReadAllBytes(Image).Skip(address).Take(length).ToArray()
+    End Function
+
+    Friend Function Text(ByVal address As Integer) As String
+        Return Encoding.ASCII.GetString(Page(address)).TrimEnd(ChrW(0))
+    End Function
+
+    Private Sub answer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles answer.Tick
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            If dialog Is Form Then Continue For
+            Dialogs.Add(dialog.Text)
+            Dim names = Controls(dialog).OfType(Of ComboBox).Where(Function(c) c.Visible AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).ToArray()
+            Dim ok = Controls(dialog).OfType(Of Button).FirstOrDefault(Function(b) {"Open", "Save"}.Contains(b.Text.Replace("&", "")))
+            If FileName IsNot Nothing AndAlso names.Length > 0 AndAlso ok IsNot Nothing Then
+                names.Last().Text = FileName
+                ok.PerformClick()
+            Else
+                dialog.Close()
+            End If
+        Next
+    End Sub
+
+    Private Shared Function Controls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Controls(c)))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        answer.Stop()
+        Pump(Function() Not (Form.BackgroundRead.IsBusy Or Form.BackgroundMonitor.IsBusy Or Form.BackgroundSyncro.IsBusy Or Form.BackgroundLoadFile.IsBusy Or Form.BackgroundSaveFile.IsBusy))
+        Form.Dispose()
+        File.Delete(Image & ".status")
+        File.Delete(Image)
+    End Sub
+End Class
