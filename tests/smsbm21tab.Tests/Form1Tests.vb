@@ -124,9 +124,10 @@ Public Class Form1Tests
 
     <Fact> Sub A6_SaveWritesTheImageToAFile()
         Using s As New Session()
-            s.FileName = Path.GetTempFileName()
+            s.FileName = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".bin")
+            s.Form.RadioButton5.Checked = True
             s.Form.ButtonSave.PerformClick()
-            Assert.True(s.Pump(Function() s.Form.ButtonRead.Visible AndAlso New FileInfo(s.FileName).Length = 32064))
+            Assert.True(s.Pump(Function() s.Form.ButtonRead.Visible AndAlso New FileInfo(s.FileName).Length = 32064), String.Join("|", s.Dialogs) & " " & s.FileName)
             Assert.Equal(s.Page(0, 32064), File.ReadAllBytes(s.FileName))
         End Using
     End Sub
@@ -137,11 +138,13 @@ Public Class Form1Tests
             Poke(data, 0, "cf01")
             s.FileName = Path.GetTempFileName()
             File.WriteAllBytes(s.FileName, data)
+            s.Form.RadioButton5.Checked = True
             s.Form.ButtonLoad.PerformClick()
-            Assert.True(s.Pump(Function() s.Form.PasswordTextbox1.Text = "cf01"))
+            Assert.True(s.Pump(Function() s.Form.PasswordTextbox1.Text = "cf01"), String.Join("|", s.Dialogs) & " " & s.Text(0))
             Assert.Equal("cf01", s.Text(0).Substring(0, 4))
             File.WriteAllBytes(s.FileName, New Byte(99) {})
             s.Dialogs.Clear()
+            s.Form.RadioButton5.Checked = True
             s.Form.ButtonLoad.PerformClick()
             Assert.True(s.Pump(Function() s.Dialogs.Contains("File error!")))
             Assert.Equal("cf01", s.Text(0).Substring(0, 4))
@@ -154,14 +157,16 @@ Public Class Form1Tests
             Dim data As Byte() = factory.ToArray()
             Poke(data, 0, "zz99")
             File.WriteAllBytes(s.Image, data)
+            s.Form.RadioButton5.Checked = True
             s.Form.ButtonFactory.PerformClick()
-            Assert.True(s.Pump(Function() s.Text(0).StartsWith("0000") AndAlso s.Form.ButtonRead.Visible))
+            Assert.True(s.Pump(Function() s.Text(0).StartsWith("0000") AndAlso s.Form.ButtonRead.Visible), String.Join("|", s.Dialogs) & " " & s.Text(0))
             Assert.Equal(factory, s.Page(0, 32064))
         End Using
     End Sub
 
     <Fact> Sub A9_ResetKeepsTheDeviceAttached()
         Using s As New Session()
+            s.Form.RadioButton5.Checked = True
             s.Form.ButtonReset.PerformClick()
             Assert.True(s.Form.PanelPrincipale.Visible)
         End Using
@@ -172,12 +177,15 @@ Public Class Form1Tests
             Assert.Equal("&File", s.Form.menuFile.Text)
             s.Form.ItToolStripMenuItem.PerformClick()
             Assert.Equal("/it", Global.smsbm21tab.My.MySettingsProperty.Settings.Localized)
-            Assert.Equal("&File", s.Form.menuFile.Text)
+            Assert.Equal("&Stampa", s.Form.menuPrint.Text)
+            Assert.Equal("Amministratori", s.Form.RadioButton1.Text)
+            Assert.Equal("Modalità automatica", s.Form.ComboBoxRmode.Items(3))
+            Assert.Equal("Aggiungi", s.Form.NumberList1.Button1.Text)
         End Using
     End Sub
 
     <Fact> Sub A11_AdministratorsListHoldsSixNumbers()
-        Using s As New Session(plugged:=False)
+        Using s As New Session()
             Dim list As NumberList = s.Form.NumberList1
             For n As Integer = 1 To 6
                 list.Add("+3900" & n & New String(ChrW(0), 14))
@@ -213,7 +221,7 @@ Public Class Form1Tests
                 .ComboBoxCmode.SelectedIndex = 0
                 Assert.False(.TextBoxCreditNum.Enabled)
                 .CheckBoxCalibration.Checked = True
-                Assert.True(.Calibration1.Visible)
+                Assert.True(.Calibration1.Enabled)
                 .PasswordTextbox1.Text = "12"
                 Fire(.PasswordTextbox1, "OnLeave")
                 Assert.Equal("1200", .PasswordTextbox1.Text)

@@ -30,7 +30,8 @@ Friend Class Session
     ''' Waits until the device's configuration has been read into the tabs.
     ''' </summary>
     Friend Sub WaitRead()
-        Assert.True(Pump(Function() Form.PanelPrincipale.Visible AndAlso Form.ButtonRead.Visible))
+        ' Update takes the inputs from the last status, so the first status is awaited too.
+        Assert.True(Pump(Function() Form.PanelPrincipale.Visible AndAlso Form.ButtonRead.Visible AndAlso Form.Label4.Text <> ""))
     End Sub
 
     Friend Function Pump(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 20) As Boolean
@@ -58,9 +59,10 @@ Friend Class Session
             Dim ok = Controls(dialog).OfType(Of Button).FirstOrDefault(Function(b) {"Open", "Save"}.Contains(b.Text.Replace("&", "")))
             If FileName IsNot Nothing AndAlso names.Length > 0 AndAlso ok IsNot Nothing Then
                 names.Last().Text = FileName
-                ok.PerformClick()
+                ' Answered after this tick, so a box the answer opens is answered by the next.
+                dialog.BeginInvoke(New MethodInvoker(AddressOf ok.PerformClick))
             Else
-                dialog.Close()
+                dialog.BeginInvoke(New MethodInvoker(AddressOf dialog.Close))
             End If
         Next
     End Sub
