@@ -229,6 +229,50 @@ Public Class Form1Tests
         End Using
     End Sub
 
+    <Fact> Sub A14_PrintPrintsTheWindowLandscape()
+        Using s As New Session(plugged:=False)
+            ' The PDF printer of .ci/run writes each job into ~/PDF.
+            Dim folder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+            Dim count = Function() If(Directory.Exists(folder), Directory.GetFiles(folder).Length, 0)
+            Dim before As Integer = count()
+            s.Press = "OK"
+            s.Form.menuPrint.PerformClick()
+            Assert.True(s.Form.PrintForm1.PrinterSettings.DefaultPageSettings.Landscape)
+            Assert.True(s.Form.MenuStrip1.Visible)
+            Assert.True(s.Pump(Function() count() > before, 60))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The programs running whose command line names the file.
+    ''' </summary>
+    Private Shared Function Started(ByVal name As String) As Process()
+        Return Process.GetProcesses().Where(Function(p)
+                                                Try
+                                                    Return File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(name)
+                                                Catch ex As IOException
+                                                    Return False
+                                                End Try
+                                            End Function).ToArray()
+    End Function
+
+    <Fact> Sub A15_ContentsOpensTheManual()
+        Using s As New Session(plugged:=False)
+            ' Throws where the manual can't be started from the program's folder.
+            s.Form.menuContents.PerformClick()
+            s.Pump(Function() Started("manual.pdf").Length > 0, 2)
+            Array.ForEach(Started("manual.pdf"), Sub(p) p.Kill())
+        End Using
+    End Sub
+
+    <Fact> Sub A16_FirmwareUpdateStartsTheFlasher()
+        Using s As New Session(plugged:=False)
+            s.Form.menuUpdate.PerformClick()
+            Assert.True(s.Pump(Function() Started("HIDBootLoader.exe").Length > 0))
+            Array.ForEach(Started("HIDBootLoader.exe"), Sub(p) p.Kill())
+        End Using
+    End Sub
+
     <Fact> Sub A17_CheckForUpdatesOutsideClickOnceDoesNothing()
         Using s As New Session(plugged:=False)
             s.Form.ToolStripMenuItem1.PerformClick()

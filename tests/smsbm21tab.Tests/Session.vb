@@ -4,14 +4,15 @@ Imports System.Text
 
 ''' <summary>
 ''' Form1 shown as the program shows it, over an emulated device whose image starts as a copy of
-''' factorydefault.bin. Dialogs the jobs open are answered from here: a file dialog gets FileName,
-''' the others are closed, and each one's caption is kept in Dialogs.
+''' factorydefault.bin. Dialogs the jobs open are answered from here: a file dialog gets FileName, a
+''' dialog with the button Press has it pressed, the others are closed; each caption is kept in Dialogs.
 ''' </summary>
 Friend Class Session
     Implements IDisposable
     Friend ReadOnly Image As String = Path.GetTempFileName()
     Friend ReadOnly Dialogs As New List(Of String)
     Friend FileName As String
+    Friend Press As String
     Friend Form As Form1
     Private WithEvents answer As New Timer With {.Interval = 200}
 
@@ -56,9 +57,9 @@ Friend Class Session
             If dialog Is Form Then Continue For
             Dialogs.Add(dialog.Text)
             Dim names = Controls(dialog).OfType(Of ComboBox).Where(Function(c) c.Visible AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).ToArray()
-            Dim ok = Controls(dialog).OfType(Of Button).FirstOrDefault(Function(b) {"Open", "Save"}.Contains(b.Text.Replace("&", "")))
-            If FileName IsNot Nothing AndAlso names.Length > 0 AndAlso ok IsNot Nothing Then
-                names.Last().Text = FileName
+            Dim ok = Controls(dialog).OfType(Of Button).FirstOrDefault(Function(b) {"Open", "Save", Press}.Contains(b.Text.Replace("&", "")))
+            If FileName IsNot Nothing AndAlso names.Length > 0 Then names.Last().Text = FileName
+            If ok IsNot Nothing AndAlso (FileName IsNot Nothing OrElse Press IsNot Nothing) Then
                 ' Answered after this tick, so a box the answer opens is answered by the next.
                 dialog.BeginInvoke(New MethodInvoker(AddressOf ok.PerformClick))
             Else
