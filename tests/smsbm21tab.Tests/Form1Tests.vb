@@ -184,10 +184,19 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A11_AdministratorsListHoldsSixNumbers()
+    <Fact> Sub A11_AdministratorsAddedThroughTheDialogAtMostSix()
         Using s As New Session()
             Dim list As NumberList = s.Form.NumberList1
-            For n As Integer = 1 To 6
+            Dim changes As Integer
+            AddHandler list.User_Added, Sub() changes += 1
+            s.Press = "OK"
+            s.Phone = {"+39001", ""}
+            list.Button1.PerformClick()
+            ' The same number again is refused.
+            list.Button1.PerformClick()
+            Assert.Equal({"+39001"}, list.GetNumbers())
+            Assert.Equal(1, changes)
+            For n As Integer = 2 To 6
                 list.Add("+3900" & n & New String(ChrW(0), 14))
             Next
             Assert.False(list.Button1.Enabled)
@@ -199,14 +208,20 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A12_RingUsersReadBackAndDuplicatesRefused()
-        Using s As New Session(plugged:=False)
-            s.Form.RingList1.Add("+39111", "Ann")
-            s.Form.RingList1.Add("+39222", "Bob")
+    <Fact> Sub A12_RingUsersAddedThroughTheDialogDuplicatesRefused()
+        Using s As New Session()
+            s.Form.RMODE = 1
+            s.Form.RadioButton3.Checked = True
+            Dim add As Button = Session.Controls(s.Form.RingList1).OfType(Of Button).First(Function(b) b.Text = "Add")
+            s.Press = "OK"
+            s.Phone = {"+39111", "Ann"}
+            add.PerformClick()
+            s.Phone = {"+39222", "Bob"}
+            add.PerformClick()
+            add.PerformClick()
             Dim users = s.Form.RingList1.Users
             Assert.Equal({"+39111", "+39222"}, users.Select(Function(u) u.Number))
             Assert.Equal({"Ann", "Bob"}, users.Select(Function(u) u.Name))
-            Assert.True(s.Form.RingList1.IsPresent("+39222"))
             Assert.Equal("2/300", s.Form.RingList1.Label1.Text)
         End Using
     End Sub

@@ -4,8 +4,9 @@ Imports System.Text
 
 ''' <summary>
 ''' Form1 shown as the program shows it, over an emulated device whose image starts as a copy of
-''' factorydefault.bin. Dialogs the jobs open are answered from here: a file dialog gets FileName, a
-''' dialog with the button Press has it pressed, the others are closed; each caption is kept in Dialogs.
+''' factorydefault.bin. Dialogs the jobs open are answered from here: a file dialog gets FileName, the
+''' user dialog gets Phone (number and name), a dialog with the button Press has it pressed, the others
+''' are closed; each caption is kept in Dialogs.
 ''' </summary>
 Friend Class Session
     Implements IDisposable
@@ -13,6 +14,7 @@ Friend Class Session
     Friend ReadOnly Dialogs As New List(Of String)
     Friend FileName As String
     Friend Press As String
+    Friend Phone As String()
     Friend Form As Form1
     Private WithEvents answer As New Timer With {.Interval = 200}
 
@@ -59,6 +61,11 @@ Friend Class Session
             Dim names = Controls(dialog).OfType(Of ComboBox).Where(Function(c) c.Visible AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).ToArray()
             Dim ok = Controls(dialog).OfType(Of Button).FirstOrDefault(Function(b) {"Open", "Save", Press}.Contains(b.Text.Replace("&", "")))
             If FileName IsNot Nothing AndAlso names.Length > 0 Then names.Last().Text = FileName
+            Dim user = TryCast(dialog, RinguserDialog)
+            If user IsNot Nothing AndAlso Phone IsNot Nothing Then
+                user.PhoneNumber = Phone(0)
+                user.PhoneName = Phone(1)
+            End If
             If ok IsNot Nothing AndAlso (FileName IsNot Nothing OrElse Press IsNot Nothing) Then
                 ' Answered after this tick, so a box the answer opens is answered by the next.
                 dialog.BeginInvoke(New MethodInvoker(AddressOf ok.PerformClick))
@@ -68,7 +75,7 @@ Friend Class Session
         Next
     End Sub
 
-    Private Shared Function Controls(ByVal parent As Control) As IEnumerable(Of Control)
+    Friend Shared Function Controls(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Controls(c)))
     End Function
 
