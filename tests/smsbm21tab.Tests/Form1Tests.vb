@@ -22,6 +22,21 @@ Public Class Form1Tests
         End Using
     End Sub
 
+    <Fact> Sub A1_ProgramStartedWithDeKeepsGerman()
+        ' The settings of the program itself, kept under its company's folder.
+        Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "TALLERIX")
+        Dim start As Date = Now.AddSeconds(-1)
+        Dim saved = Function() Directory.Exists(folder) AndAlso Directory.GetFiles(folder, "user.config", SearchOption.AllDirectories).Any(Function(f) File.GetLastWriteTime(f) >= start AndAlso File.ReadAllText(f).Contains("/de"))
+        Using program As Process = Process.Start(New ProcessStartInfo("mono", "smsbm21tab.exe /de") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory})
+            Dim limit As Date = Now.AddSeconds(30)
+            Do Until saved() OrElse Now > limit
+                Threading.Thread.Sleep(200)
+            Loop
+            program.Kill()
+        End Using
+        Assert.True(saved())
+    End Sub
+
     <Fact> Sub A2_PlugReadsEverySettingUnplugHidesThePanel()
         Using s As New Session()
             Assert.Equal("0000", s.Form.PasswordTextbox1.Text)
