@@ -25,7 +25,8 @@ Public Class PrintForm
     Public Sub Print(printForm As System.Windows.Forms.Form, printFlags As PrintOption)
         ' Taken from the screen, as Mono's DrawToBitmap leaves out the child controls. Mono places
         ' a window at its client area and knows no frame a window manager draws, so the whole
-        ' window it knows is the client area.
+        ' window it knows is the client area. A dialog just closed is first cleared from the screen.
+        Application.DoEvents()
         Using image As New Bitmap(printForm.ClientSize.Width, printForm.ClientSize.Height), doc As New PrintDocument
             printForm.Refresh()
             Using g = Graphics.FromImage(image)

@@ -92,6 +92,13 @@ Public Class Form1Tests
             report(16) = 1
             File.WriteAllBytes(s.Image & ".status", report)
             Assert.True(s.Pump(Function() s.Form.ToolAlert.Text <> ""))
+            ' A ringing unit plays the ring, then the monitor goes on.
+            report(18) = 1 : report(2) = 23
+            File.WriteAllBytes(s.Image & ".status", report)
+            Assert.True(s.Pump(Function() s.Form.LabelTempInt.Text = "23.5°C"))
+            report(18) = 0 : report(2) = 24
+            File.WriteAllBytes(s.Image & ".status", report)
+            Assert.True(s.Pump(Function() s.Form.LabelTempInt.Text = "24.5°C"))
         End Using
     End Sub
 
