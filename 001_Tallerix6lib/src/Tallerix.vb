@@ -35,6 +35,7 @@ Public Class Tallerix
     Private Hids() As HidDevice
     Private WithEvents Hid As HidDevice
     Private WithEvents SearchDevice As New Timers.Timer
+    Private ReadOnly searchLock As New Object
     Private devidx As Integer
     ''' <summary>
     ''' Specify the Index-Position of the TALLERIX-Device from the HidDevices if connected more than a TALLERIX-Device.
@@ -49,39 +50,42 @@ Public Class Tallerix
         devidx = index
     End Sub
     ''' <summary>
-    ''' Runs on a thread-pool thread every 100 ms and can start again while an earlier tick is still
-    ''' running. With no handle it enumerates devices by VID and PID. An explicit index picks that
+    ''' Runs on a thread-pool thread every 100 ms; a tick that starts while an earlier one is still
+    ''' running waits for it. With no handle it enumerates devices by VID and PID. An explicit index picks that
     ''' device without checking the product name; otherwise the first one named "TALLERIX.006" is taken.
     ''' An index past the end just retries on the next tick.
     ''' </summary>
     Private Sub SearchDevice_Elapsed(ByVal sender As System.Object, ByVal e As ElapsedEventArgs) Handles SearchDevice.Elapsed
-        If Hid Is Nothing Then
-            Hids = HidDevices.Enumerate(VID, PID)
-            If devidx >= 0 Then
-                If devidx < Hids.Length Then
-                    ' Assigning the WithEvents field hooks Hid_Inserted and Hid_Removed to the new
-                    ' instance.
-                    Hid = New HidDevice(Hids(devidx).DevicePath, Hids(devidx).Description)
-                    'aprendo il canale di comunicazione IO con la periferica USB
-                    Hid.Open(HidDevice.DeviceMode.NonOverlapped, HidDevice.DeviceMode.NonOverlapped)
-                End If
-            Else
-                For index As Integer = 0 To Hids.Length - 1
-                    If Hids(index).ProductName = "TALLERIX.006" Then
-                        Hid = New HidDevice(Hids(index).DevicePath, Hids(index).Description)
+        ' One tick at a time, and never while Hid_Removed tears the handle down.
+        SyncLock searchLock
+            If Hid Is Nothing Then
+                Hids = HidDevices.Enumerate(VID, PID)
+                If devidx >= 0 Then
+                    If devidx < Hids.Length Then
+                        ' Assigning the WithEvents field hooks Hid_Inserted and Hid_Removed to the new
+                        ' instance.
+                        Hid = New HidDevice(Hids(devidx).DevicePath, Hids(devidx).Description)
                         'aprendo il canale di comunicazione IO con la periferica USB
                         Hid.Open(HidDevice.DeviceMode.NonOverlapped, HidDevice.DeviceMode.NonOverlapped)
-                        Exit For
                     End If
-                Next
+                Else
+                    For index As Integer = 0 To Hids.Length - 1
+                        If Hids(index).ProductName = "TALLERIX.006" Then
+                            Hid = New HidDevice(Hids(index).DevicePath, Hids(index).Description)
+                            'aprendo il canale di comunicazione IO con la periferica USB
+                            Hid.Open(HidDevice.DeviceMode.NonOverlapped, HidDevice.DeviceMode.NonOverlapped)
+                            Exit For
+                        End If
+                    Next
+                End If
+            Else
+                ' A handle that is no longer open is dropped so the next tick searches again. This
+                ' path does not raise Detached.
+                If Hid.IsOpen = False Then
+                    Hid = Nothing
+                End If
             End If
-        Else
-            ' A handle that is no longer open is dropped so the next tick searches again. This
-            ' path does not raise Detached.
-            If Hid.IsOpen = False Then
-                Hid = Nothing
-            End If
-        End If
+        End SyncLock
     End Sub
     ''' <summary>
     ''' Helper for Eeprom programming and Control to the TALLERIX
@@ -699,18 +703,20 @@ Public Class Tallerix
     End Sub
     ''' <summary>
     ''' Polling stops while the handle is torn down and restarts at the end, so the next tick
-    ''' enumerates afresh. Stop does not wait for a tick that is already running. Detached is raised
+    ''' enumerates afresh. A tick that is already running finishes first. Detached is raised
     ''' after Hid is cleared, so handlers already see IsConnected as False.
     ''' </summary>
     Private Sub Hid_Removed(sender As Object, e As System.EventArgs) Handles Hid.Removed
-        SearchDevice.Stop()
-        Hid.Close()
-        Hid.Dispose()
-        Hid = Nothing
-        ' Reinizializza i devices collegati
-        Hids = Nothing
-        Raise(DetachedEvent, New Object() {Me, New EventArgs()})
-        SearchDevice.Start()
+        SyncLock searchLock
+            SearchDevice.Stop()
+            Hid.Close()
+            Hid.Dispose()
+            Hid = Nothing
+            ' Reinizializza i devices collegati
+            Hids = Nothing
+            Raise(DetachedEvent, New Object() {Me, New EventArgs()})
+            SearchDevice.Start()
+        End SyncLock
     End Sub
     ''' <summary>
     ''' Calls each subscriber in its own way. If the target is an ISynchronizeInvoke that needs

@@ -130,9 +130,11 @@ Partial Public Class Form1
             DisabilitaControlli()
             SetTabPanel = TabPage6
             ProgressBar1.Maximum = 32000
+            WaitUsbFree()
             BackgroundLoadFile.RunWorkerAsync(factory)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "File error!")
+            AbilitaControlli()
         End Try
     End Sub
 
@@ -317,6 +319,19 @@ Partial Public Class Form1
         If BackgroundRead.IsBusy Then Return True
         Return False
     End Function
+
+    ''' <summary>
+    ''' Lets the window run until no worker uses the link. Timer1 starts no new poll meanwhile, and
+    ''' nothing runs between the return and the caller's RunWorkerAsync.
+    ''' </summary>
+    Private Sub WaitUsbFree()
+        Timer1.Stop()
+        Do While UsbBusy()
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Timer1.Start()
+    End Sub
 
     Public Property TMODE() As Integer
         Get
@@ -544,6 +559,7 @@ Partial Public Class Form1
                 DisabilitaControlli()
                 SetTabPanel = TabPage6
                 ProgressBar1.Maximum = 32000
+                WaitUsbFree()
                 BackgroundLoadFile.RunWorkerAsync(Configuration)
 
                 Dim MioDirectory As System.IO.DirectoryInfo
@@ -613,6 +629,7 @@ Partial Public Class Form1
 
             ProgressBar1.Maximum = 32000
             SetTabPanel = TabPage6
+            WaitUsbFree()
             BackgroundSaveFile.RunWorkerAsync()
 
 

@@ -249,6 +249,12 @@ Partial Public Class Form1
             TallerixSet.Reply = 0
         End If
         Main_Users = Me.NumberList1.GetNumbers()
+        ' The texts are taken here, on the window's thread, for the worker to send.
+        SMS_in1open = Sms1open.Text
+        SMS_in1close = Sms1close.Text
+        SMS_in2open = Sms2open.Text
+        SMS_in2close = Sms2close.Text
+        SMS_pulse = SmsTextboxPulse.Text
         Dim arr() As Tallerix.Users
         arr = RingList1.Users
         Ring_Users = Nothing
@@ -290,18 +296,18 @@ Partial Public Class Form1
 
         BackgroundSyncro.ReportProgress(20)
 
-        Tallerix.SetInput1Open_Text(Sms1open.Text)
+        Tallerix.SetInput1Open_Text(SMS_in1open)
 
         BackgroundSyncro.ReportProgress(30)
 
-        Tallerix.SetInput1Close_Text(Sms1close.Text)
+        Tallerix.SetInput1Close_Text(SMS_in1close)
 
         BackgroundSyncro.ReportProgress(40)
 
-        Tallerix.SetInput2Open_Text(Sms2open.Text)
+        Tallerix.SetInput2Open_Text(SMS_in2open)
         BackgroundSyncro.ReportProgress(50)
 
-        Tallerix.SetInput2Close_Text(Sms2close.Text)
+        Tallerix.SetInput2Close_Text(SMS_in2close)
         BackgroundSyncro.ReportProgress(60)
 
         Tallerix.SetUsers(Main_Users)
@@ -312,7 +318,7 @@ Partial Public Class Form1
 
         BackgroundSyncro.ReportProgress(80)
 
-        Tallerix.SetPulseSMS(SmsTextboxPulse.Text)
+        Tallerix.SetPulseSMS(SMS_pulse)
 
         Tallerix.SetCredit(Credit)
         Tallerix.SetInputs(Inputs)
@@ -338,8 +344,12 @@ Partial Public Class Form1
 
     End Sub
     Private Sub BackgroundSyncro_RunWorkerCompleted(sender As System.Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundSyncro.RunWorkerCompleted
-        ' This runs even if DoWork threw, so updated is set whatever the outcome.
-        updated = True
+        ' A sync that threw is reported, not marked as written.
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, string13)
+        Else
+            updated = True
+        End If
         syncronized = False
     End Sub
     'background monitor

@@ -159,6 +159,7 @@ Friend NotInheritable Class RingList
     Public Sub ClearAllEntries()
         pe.Clear()
         ListView1.Items.Clear()
+        RefreshList()
     End Sub
 
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
@@ -174,11 +175,16 @@ Friend NotInheritable Class RingList
                 myDialog.PhoneNumber = ListView1.SelectedItems(0).SubItems(1).Text.Replace(Chr(0), "")
                 myDialog.PhoneName = ListView1.SelectedItems(0).SubItems(2).Text
                 If myDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    ' The old row is removed and the edited one is appended, so it moves to the
-                    ' end and gets a new number.
-                    ListView1.Items.Remove(ListView1.SelectedItems(0))
-                    Add(myDialog.PhoneNumber, myDialog.PhoneName)
-                    RaiseEvent RingUser_Added(sender, e)
+                    ' A number changed to one another row holds is refused, as on Add.
+                    If myDialog.PhoneNumber <> ListView1.SelectedItems(0).SubItems(1).Text.Replace(Chr(0), "") AndAlso IsPresent(myDialog.PhoneNumber) Then
+                        MsgBox(Error1Str, MsgBoxStyle.Critical, Error2Str)
+                    Else
+                        ' The old row is removed and the edited one is appended, so it moves to
+                        ' the end and gets a new number.
+                        ListView1.Items.Remove(ListView1.SelectedItems(0))
+                        Add(myDialog.PhoneNumber, myDialog.PhoneName)
+                        RaiseEvent RingUser_Added(sender, e)
+                    End If
                 End If
             End If
         End Using
@@ -196,8 +202,8 @@ Friend NotInheritable Class RingList
 
     Public Function IsPresent(ByVal user As String) As Boolean
         For Each item As ListViewItem In ListView1.Items
-            ' A stored number that merely contains the given text also counts as present.
-            If item.SubItems(1).Text.Contains(user) Then
+            ' Numbers read from the device keep their NUL padding, which is left out here.
+            If item.SubItems(1).Text.Replace(Chr(0), "") = user Then
                 Return True
             End If
         Next

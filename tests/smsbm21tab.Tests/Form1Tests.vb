@@ -119,6 +119,11 @@ Public Class Form1Tests
             Assert.Equal("Window opened", s.Text(&H500))
             Assert.Equal("+39111", s.Text(&H280))
             Assert.Equal("Bob", s.Text(&H3200))
+            ' An update that fails, here on a password short of four characters, says so.
+            s.WaitRead()
+            s.Form.PasswordTextbox1.Text = "12"
+            s.Form.ButtonSyncro.PerformClick()
+            Assert.True(s.Pump(Function() s.Dialogs.Contains("Error")))
         End Using
     End Sub
 
@@ -148,7 +153,10 @@ Public Class Form1Tests
         Using s As New Session()
             s.FileName = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".bin")
             s.Form.RadioButton5.Checked = True
+            ' Confirmed while the monitor is busy with a ringing unit, the save waits for it.
+            s.Ring()
             s.Form.ButtonSave.PerformClick()
+            Assert.False(s.Form.BackgroundMonitor.IsBusy)
             Assert.True(s.Pump(Function() s.Form.ButtonRead.Visible AndAlso New FileInfo(s.FileName).Length = 32064), String.Join("|", s.Dialogs) & " " & s.FileName)
             Assert.Equal(s.Page(0, 32064), File.ReadAllBytes(s.FileName))
         End Using
@@ -161,7 +169,10 @@ Public Class Form1Tests
             s.FileName = Path.GetTempFileName()
             File.WriteAllBytes(s.FileName, data)
             s.Form.RadioButton5.Checked = True
+            ' Confirmed while the monitor is busy with a ringing unit, the load waits for it.
+            s.Ring()
             s.Form.ButtonLoad.PerformClick()
+            Assert.False(s.Form.BackgroundMonitor.IsBusy)
             Assert.True(s.Pump(Function() s.Form.PasswordTextbox1.Text = "cf01"), String.Join("|", s.Dialogs) & " " & s.Text(0))
             Assert.Equal("cf01", s.Text(0).Substring(0, 4))
             File.WriteAllBytes(s.FileName, New Byte(99) {})
@@ -180,7 +191,10 @@ Public Class Form1Tests
             Poke(data, 0, "zz99")
             File.WriteAllBytes(s.Image, data)
             s.Form.RadioButton5.Checked = True
+            ' Pressed while the monitor is busy with a ringing unit, the restore waits for it.
+            s.Ring()
             s.Form.ButtonFactory.PerformClick()
+            Assert.False(s.Form.BackgroundMonitor.IsBusy)
             Assert.True(s.Pump(Function() s.Text(0).StartsWith("0000") AndAlso s.Form.ButtonRead.Visible), String.Join("|", s.Dialogs) & " " & s.Text(0))
             Assert.Equal(factory, s.Page(0, 32064))
         End Using
@@ -241,10 +255,13 @@ Public Class Form1Tests
             s.Phone = {"+39222", "Bob"}
             add.PerformClick()
             add.PerformClick()
+            ' A number that is only part of a stored one is another number.
+            s.Phone = {"+3911", "Cy"}
+            add.PerformClick()
             Dim users = s.Form.RingList1.Users
-            Assert.Equal({"+39111", "+39222"}, users.Select(Function(u) u.Number))
-            Assert.Equal({"Ann", "Bob"}, users.Select(Function(u) u.Name))
-            Assert.Equal("2/300", s.Form.RingList1.Label1.Text)
+            Assert.Equal({"+39111", "+39222", "+3911"}, users.Select(Function(u) u.Number))
+            Assert.Equal({"Ann", "Bob", "Cy"}, users.Select(Function(u) u.Name))
+            Assert.Equal("3/300", s.Form.RingList1.Label1.Text)
         End Using
     End Sub
 

@@ -37,6 +37,19 @@ Friend Class Session
         Assert.True(Pump(Function() Form.PanelPrincipale.Visible AndAlso Form.ButtonRead.Visible AndAlso Form.Label4.Text <> ""))
     End Sub
 
+    ''' <summary>
+    ''' Makes the unit ring and waits until the monitor is busy with the ring, which takes it a
+    ''' second.
+    ''' </summary>
+    Friend Sub Ring()
+        Dim report(64) As Byte
+        report(18) = 1
+        File.WriteAllBytes(Image & ".status", report)
+        Assert.True(Pump(Function() Form.BackgroundMonitor.IsBusy))
+        Assert.True(Pump(Function() Not Form.BackgroundMonitor.IsBusy))
+        Assert.True(Pump(Function() Form.BackgroundMonitor.IsBusy))
+    End Sub
+
     Friend Function Pump(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 20) As Boolean
         Dim limit As Date = Now.AddSeconds(seconds)
         Do Until done() OrElse Now > limit
@@ -80,8 +93,9 @@ Friend Class Session
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        answer.Stop()
+        ' Boxes that the workers still open, as when a test fails midway, are answered meanwhile.
         Pump(Function() Not (Form.BackgroundRead.IsBusy Or Form.BackgroundMonitor.IsBusy Or Form.BackgroundSyncro.IsBusy Or Form.BackgroundLoadFile.IsBusy Or Form.BackgroundSaveFile.IsBusy))
+        answer.Stop()
         Form.Dispose()
         File.Delete(Image & ".status")
         File.Delete(Image)
