@@ -125,10 +125,10 @@ Public Class Tallerix
     ''' <summary>
     ''' Get the SMS sent via GSM on the INPUT1 Open Condition
     ''' </summary>
-    ''' <param name="smsbosy">SMS Text</param>
+    ''' <param name="smsbody">SMS Text</param>
     ''' <returns>True:OK ELSE= Error</returns>
     ''' <remarks>smsbody passed by reference ByRef</remarks>
-    Public Function GetInput1Open_Text(ByRef smsbosy As String) As Boolean
+    Public Function GetInput1Open_Text(ByRef smsbody As String) As Boolean
         ' Both pages are read into the same buffer. The ByRef argument is assigned only when both
         ' reads succeed, so on failure the caller's string is left as it was.
         Dim buffer As String = ""
@@ -136,75 +136,75 @@ Public Class Tallerix
         If Not Memory.ReadEEpromPage(SMS1_OPENED_0, buffer) Then Return False
         If Not Memory.ReadEEpromPage(SMS1_OPENED_1, buffer) Then Return False
 
-        smsbosy = buffer
+        smsbody = buffer
         Return True
     End Function
     ''' <summary>
     ''' Get the SMS sent via GSM on the INPUT1 Close Condition
     ''' </summary>
-    ''' <param name="smsbosy">SMS Text</param>
+    ''' <param name="smsbody">SMS Text</param>
     ''' <returns>True:OK ELSE= Error</returns>
     ''' <remarks>smsbody passed by reference ByRef</remarks>
-    Public Function GetInput1Close_Text(ByRef smsbosy As String) As Boolean
+    Public Function GetInput1Close_Text(ByRef smsbody As String) As Boolean
         Dim buffer As String = ""
         'SMS1_CLOSED (75 Char Max)
         If Not Memory.ReadEEpromPage(SMS1_CLOSED_0, buffer) Then Return False
         If Not Memory.ReadEEpromPage(SMS1_CLOSED_1, buffer) Then Return False
 
-        smsbosy = buffer
+        smsbody = buffer
         Return True
     End Function
     ''' <summary>
     ''' Get the SMS sent via GSM on the INPUT2 Open Condition
     ''' </summary>
-    ''' <param name="smsbosy">SMS Text</param>
+    ''' <param name="smsbody">SMS Text</param>
     ''' <returns>True:OK ELSE= Error</returns>
     ''' <remarks>smsbody passed by reference ByRef</remarks>
-    Public Function GetInput2Open_Text(ByRef smsbosy As String) As Boolean
+    Public Function GetInput2Open_Text(ByRef smsbody As String) As Boolean
         Dim buffer As String = ""
         If Not Memory.ReadEEpromPage(SMS2_OPENED_0, buffer) Then Return False
         If Not Memory.ReadEEpromPage(SMS2_OPENED_1, buffer) Then Return False
 
-        smsbosy = buffer
+        smsbody = buffer
         Return True
     End Function
     ''' <summary>
     ''' Get the SMS sent via GSM on the INPUT2 Close Condition
     ''' </summary>
-    ''' <param name="smsbosy">SMS Text</param>
+    ''' <param name="smsbody">SMS Text</param>
     ''' <returns>True:OK ELSE= Error</returns>
     ''' <remarks>smsbody passed by reference ByRef</remarks>
-    Public Function GetInput2Close_Text(ByRef smsbosy As String) As Boolean
+    Public Function GetInput2Close_Text(ByRef smsbody As String) As Boolean
         Dim buffer As String = ""
         If Not Memory.ReadEEpromPage(SMS2_CLOSED_0, buffer) Then Return False
         If Not Memory.ReadEEpromPage(SMS2_CLOSED_1, buffer) Then Return False
 
-        smsbosy = buffer
+        smsbody = buffer
         Return True
     End Function
     ''' <summary>
     ''' Get the SMS sent via GSM to the Number as an Alarm in case of Stop or lack of pulse from TALLERIX
     ''' </summary>
-    ''' <param name="smsbosy">SMS Text</param>
+    ''' <param name="smsbody">SMS Text</param>
     ''' <returns>True:OK ELSE= Error</returns>
     ''' <remarks></remarks>
-    Public Function GetPulseSMS(ByRef smsbosy As String) As Boolean
+    Public Function GetPulseSMS(ByRef smsbody As String) As Boolean
         Dim buffer As String = ""
         ' This is the same page as PulseString, so both return the same text.
         If Not Memory.ReadEEpromPage(&H980, buffer) Then Return False
 
-        smsbosy = buffer
+        smsbody = buffer
         Return True
     End Function
     ''' <summary>
     ''' Set the SMS sent via GSM to the Number as an Alarm in case of Stop or lack of pulse from TALLERIX
     ''' </summary>
-    ''' <param name="smsbosy">SMS Text</param>
+    ''' <param name="smsbody">SMS Text</param>
     ''' <returns>True:OK ELSE= Error</returns>
     ''' <remarks></remarks>
-    Public Function SetPulseSMS(ByRef smsbosy As String) As Boolean
+    Public Function SetPulseSMS(ByRef smsbody As String) As Boolean
         ' Writes the same page as the PulseString setter.
-        If Not Memory.WriteEEpromPage(&H980, smsbosy) Then Return False
+        If Not Memory.WriteEEpromPage(&H980, smsbody) Then Return False
         Return True
     End Function
     ''' <summary>
@@ -520,21 +520,21 @@ Public Class Tallerix
     End Property
 #End Region
     Public Function GetUsers(ByRef userarray() As String) As Boolean
-        Dim usersList As New ArrayList, buf(63) As Byte, readstirng As String = ""
+        Dim usersList As New ArrayList, buf(63) As Byte, readString As String = ""
         If Not Memory.ReadEEpromPage(USERM0, buf) Then Return False
         ' Each page holds three 20-byte slots at 0, 20 and 40. Only slots starting with "+" are
         ' returned, as the full 20 characters with trailing NULs. With none found the result is an
         ' empty array. On a failed read the caller's array is left unchanged.
         For i As Integer = 0 To 40 Step 20
-            readstirng = Encoding.ASCII.GetString(buf, i, 20)
+            readString = Encoding.ASCII.GetString(buf, i, 20)
             'Aggiunge USER SE VALIDO
-            If readstirng.StartsWith("+") Then usersList.Add(readstirng)
+            If readString.StartsWith("+") Then usersList.Add(readString)
         Next
         If Not Memory.ReadEEpromPage(USERM1, buf) Then Return False
         For i As Integer = 0 To 40 Step 20
-            readstirng = Encoding.ASCII.GetString(buf, i, 20)
+            readString = Encoding.ASCII.GetString(buf, i, 20)
             'Aggiunge USER SE VALIDO
-            If readstirng.StartsWith("+") Then usersList.Add(readstirng)
+            If readString.StartsWith("+") Then usersList.Add(readString)
         Next
         'riversare tutto nell'array di stringhe e restituire tuto
         ReDim userarray(0 To usersList.Count - 1)
@@ -554,7 +554,7 @@ Public Class Tallerix
                 ' Entry i starts at byte i*20, and each entry must be at most 20 characters or it
                 ' runs into the next slot. Past byte 63 this throws IndexOutOfRangeException. An
                 ' empty array leaves both buffers as zeros.
-                buf(i * 20 + n) = CByte(Asc(CChar(userarray(i)(n))))
+                buf(i * 20 + n) = CByte(Asc(userarray(i)(n)))
             Next
         Next
         ' The first page is written before the second is built, so if the second write fails the
@@ -568,7 +568,7 @@ Public Class Tallerix
                     ' Entry i (3 or more) starts at byte (i-3)*20 of the second page, so entry 3
                     ' starts at 0 and entry 5 at 40. At most six entries fit in total. A seventh
                     ' starts at byte 60 and throws once it reaches byte 64.
-                    bf(i * 20 - 60 + n) = CByte(Asc(CChar(userarray(i)(n))))
+                    bf(i * 20 - 60 + n) = CByte(Asc(userarray(i)(n)))
                 Next
             Next
         End If
@@ -610,9 +610,9 @@ Public Class Tallerix
 
             ' Every slot is returned, empty or not, so the result always has 300 entries. Numbers
             ' and names keep their NUL padding and are not trimmed.
-            usersList.Add(item:=New Users(Number1, Name1))
-            usersList.Add(item:=New Users(Number2, Name2))
-            usersList.Add(item:=New Users(Number3, Name3))
+            usersList.Add(New Users(Number1, Name1))
+            usersList.Add(New Users(Number2, Name2))
+            usersList.Add(New Users(Number3, Name3))
         Next
         'Pass to the Caller
         RingUsers = usersList.ToArray
@@ -659,7 +659,7 @@ Public Class Tallerix
         ' is dismissed. The method then returns with the earlier pages already changed.
         For i As Integer = 0 To 99
             'write page 6400
-            If Not Memory.WriteEEpromPage(i * 64 + &H1900, memSet(i)) Then
+            If Not Memory.WriteEEpromPage(i * 64 + URING, memSet(i)) Then
                 MsgBox("ERROR 701")
                 Return False
             ElseIf Not Memory.WriteEEpromPage(i * 64 + &H3200, memSet(i + 100)) Then
@@ -759,17 +759,17 @@ Public Class Tallerix
     Public Function GetInputs(ByRef instatus As Inputs) As Boolean
         Dim buf(63) As Byte
         'NOTE:buf(0)=under racks(3-bbbbbbbb - unuseful 3th and 2nd byte)=1byte
-        If Not Memory.ReadEEpromPage(&H80, buf) Then Return False
+        If Not Memory.ReadEEpromPage(INPUTS_STATUS, buf) Then Return False
 
-        ' Also resets Input2 to 0, which Case 0 relies on because it only assigns Input1.
+        ' Resets every field first, so nothing of the caller's value survives.
         instatus = Nothing
 
         Select Case buf(0)
             Case 0
                 instatus.Input1 = 0
-                instatus.Input1 = 0
+                instatus.Input2 = 0
             Case 1
-                instatus.Input1 = CUShort(1)
+                instatus.Input1 = 1
                 instatus.Input2 = 0
             Case 2
                 instatus.Input1 = 0
@@ -812,7 +812,7 @@ Public Class Tallerix
         buf(1) = CType(inputset.DelayInput1 * 10, Byte)
         buf(2) = CType(inputset.DelayInput2 * 10, Byte)
 
-        Return Memory.WriteEEpromPage(&H80, buf)
+        Return Memory.WriteEEpromPage(INPUTS_STATUS, buf)
     End Function
     ''' <summary>
     ''' Get the Status report of the TALLERIX
@@ -862,16 +862,16 @@ Public Class Tallerix
                     ' "-": sign "-" with 3 and 5 gives -3.5. Any other sign byte counts as
                     ' positive.
                     Dim _NTCinternal As Single = NTC1_dec / 10.0F
-                    _NTCinternal += CSng(NTC1_int)
-                    If CStr(NTC1_sym) = "-" Then _NTCinternal *= -1.0F
+                    _NTCinternal += NTC1_int
+                    If NTC1_sym = "-"c Then _NTCinternal *= -1.0F
                     Return _NTCinternal
                 End Get
             End Property
             Public ReadOnly Property NTCexternal() As Single
                 Get
                     Dim _NTCexternal As Single = NTC2_dec / 10.0F
-                    _NTCexternal += CSng(NTC2_int)
-                    If CStr(NTC2_sym) = "-" Then _NTCexternal *= -1.0F
+                    _NTCexternal += NTC2_int
+                    If NTC2_sym = "-"c Then _NTCexternal *= -1.0F
                     Return _NTCexternal
                 End Get
             End Property
@@ -1011,7 +1011,7 @@ Public Class Tallerix
                 ' Credit is byte 25 plus byte 26 in hundredths, so 12 and 50 give 12.5. Totals
                 ' above 255, such as 255 and 10, come back as -1.
                 FinalCredit = CSng(databytes(26) / 100)
-                FinalCredit += CSng(databytes(25))
+                FinalCredit += databytes(25)
 
                 If FinalCredit > 255.0F Then Return -1.0F
 
@@ -1106,14 +1106,14 @@ Public Class Tallerix
                 Return CByte(SignedByte)
             Else
                 ' Negative values map to 256 plus the value: -1 becomes 255 and -128 becomes 128.
-                Dim uByte As Integer = (256 + CInt(SignedByte))
+                Dim uByte As Integer = (256 + SignedByte)
                 If uByte = 256 Then Return 0
                 Return CByte(uByte)
             End If
         End Function
         Private Function ByteToSByte(ByVal iByte As Byte) As SByte
             If iByte <= 127 Then
-                Return CSByte(CUInt(iByte))
+                Return CSByte(iByte)
             Else
                 ' This is the inverse of SbyteToByte: 200 becomes -56.
                 Return CSByte(iByte - 256)
