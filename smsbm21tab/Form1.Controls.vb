@@ -9,7 +9,7 @@ Partial Public Class Form1
 #Region "CONTROLLO FORM"
 
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Panel10.Visible = False
         Me.Text = My.Application.Info.ProductName & " USB MANAGER"
 
@@ -299,7 +299,6 @@ Partial Public Class Form1
             CheckBoxAuto.Checked = False
             CheckBoxFrost.Checked = False
             CheckNotify.Checked = False
-            PanelTermostato.Enabled = False
             boxTermostato.Text = string1
         Else
             PanelTermostato.Enabled = True
@@ -535,7 +534,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ValueChanged2(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub CheckBoxFrost_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles CheckBoxFrost.CheckedChanged
         ' Frost always forces Notify to the same state. Because CheckNotify is handled by
         ' ValueChanged, this edit also clears updated.

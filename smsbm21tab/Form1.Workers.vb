@@ -255,11 +255,7 @@ Partial Public Class Form1
         SMS_in2open = Sms2open.Text
         SMS_in2close = Sms2close.Text
         SMS_pulse = SmsTextboxPulse.Text
-        Dim arr() As Tallerix.Users
-        arr = RingList1.Users
-        Ring_Users = Nothing
-        ' ToArray makes a new array, so Ring_Users does not share storage with the list control.
-        Ring_Users = arr.ToArray
+        Ring_Users = RingList1.Users
 
         Dim crd As Tallerix.Credit
         crd = New Tallerix.Credit
@@ -567,9 +563,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This handles Click, so a single click copies the label.
+    ''' A single click copies the IMEI.
     ''' </summary>
-    Private Sub Label2_DoubleClick(sender As System.Object, e As System.EventArgs) Handles Label2.Click
+    Private Sub Label2_Click(sender As System.Object, e As System.EventArgs) Handles Label2.Click
         ' Clipboard.SetText throws on an empty string, hence the check.
         If Label2.Text <> "" Then
 
