@@ -54,8 +54,8 @@ Public Class TallerixTests
         Return st
     End Function
 
-#Region "Jobs"
-    <Fact> Sub L1_AttachAndDetachFollowTheImageFile()
+#Region "Members"
+    <Fact> Sub AttachAndDetachFollowTheImageFile()
         Assert.True(dev.IsConnected)
         Assert.Equal("TALLERIX.006", dev.DeviceInfo.ProductName)
         File.Delete(image)
@@ -67,7 +67,7 @@ Public Class TallerixTests
         Assert.True(dev.IsConnected)
     End Sub
 
-    <Fact> Sub L2_RawPagesOfBytesAndText()
+    <Fact> Sub RawPagesOfBytesAndText()
         Dim data As Byte() = Enumerable.Range(1, 64).Select(Function(i) CByte(i)).ToArray(), back(64) As Byte, s As String = "x"
         Assert.True(dev.Memory.WriteEEpromPage(&H7FC0, data))
         Assert.Equal(data, Page(&H7FC0))
@@ -78,21 +78,21 @@ Public Class TallerixTests
         Assert.Equal("xABC", s)
     End Sub
 
-    <Fact> Sub L3_SettingsReadBackAsWritten()
+    <Fact> Sub SettingsReadBackAsWritten()
         Dim s As New Tallerix.TallerixSettings With {.Password = "1234", .RelayMode = 1, .TempMode = 2, .NTC1Calibration = -5,
             .NTC2Calibration = 7, .Autom_threshold = 20, .Frost_hysteresis = 3, .Notify = 1, .Reply = 1}
         dev.Settings = s
         Assert.Equal(s, dev.Settings)
     End Sub
 
-    <Fact> Sub L4_InputTexts()
+    <Fact> Sub InputTextsReadBackAsWritten()
         Dim t70 As String = New String("a"c, 35) & New String("b"c, 35), a As String = "", b As String = "", c As String = "", d As String = ""
         Assert.True(dev.SetInput1Open_Text(t70) And dev.SetInput1Close_Text("c1") And dev.SetInput2Open_Text("o2") And dev.SetInput2Close_Text(t70))
         Assert.True(dev.GetInput1Open_Text(a) And dev.GetInput1Close_Text(b) And dev.GetInput2Open_Text(c) And dev.GetInput2Close_Text(d))
         Assert.Equal({t70, "c1", "o2", t70}, {a, b, c, d})
     End Sub
 
-    <Fact> Sub L5_PulseSmsAndServiceStrings()
+    <Fact> Sub PulseSmsAndServiceStrings()
         Dim sms As String = ""
         Assert.True(dev.SetPulseSMS("no pulse"))
         Assert.Equal("no pulse", dev.PulseString)
@@ -101,7 +101,7 @@ Public Class TallerixTests
         Assert.Equal({"beat", "on", "off", "+39333"}, {sms, dev.OnString, dev.OffString, dev.NotifyString})
     End Sub
 
-    <Fact> Sub L6_AdministratorsStartingWithPlus()
+    <Fact> Sub AdministratorsStartingWithPlus()
         Dim back() As String = Nothing
         Assert.True(dev.SetUsers({"+391", "+392", "3930", "+394", "+395"}))
         Assert.True(dev.GetUsers(back))
@@ -109,7 +109,7 @@ Public Class TallerixTests
         Assert.Equal(20, back(0).Length)
     End Sub
 
-    <Fact> Sub L7_RingUsers()
+    <Fact> Sub RingUsersReadBackAsWritten()
         Dim changed As Integer, back() As Tallerix.Users = Nothing
         Dim users = Enumerable.Range(1, 4).Select(Function(i) New Tallerix.Users("+39" & i, "user" & i)).ToArray()
         AddHandler dev.UserListChanged, Sub() changed += 1
@@ -123,14 +123,14 @@ Public Class TallerixTests
         Assert.Equal(200, changed)
     End Sub
 
-    <Fact> Sub L8_Credit()
+    <Fact> Sub CreditReadBackAsWritten()
         Dim c As New Tallerix.Credit With {.CreditMode = 2, .CreditNumber = "4916", .CreditText = "SALDO"}, back As Tallerix.Credit
         Assert.True(dev.SetCredit(c))
         Assert.True(dev.GetCredit(back))
         Assert.Equal(c, back)
     End Sub
 
-    <Fact> Sub L9_Inputs()
+    <Fact> Sub InputsReadBackAsWritten()
         Dim inputs As New Tallerix.Inputs With {.Input1 = 1, .Input2 = 0, .DelayInput1 = 2.5F, .DelayInput2 = 0.3F}, back As Tallerix.Inputs
         Assert.True(dev.SetInputs(inputs))
         Assert.True(dev.GetInputs(back))
@@ -139,13 +139,13 @@ Public Class TallerixTests
         Assert.Equal(Tallerix.InStatus.CLOSED, dev(Tallerix.InList.ING2))
     End Sub
 
-    <Fact> Sub L10_Relay()
+    <Fact> Sub RelaySwitchedOn()
         dev.OutputStatus = Tallerix.OutStatus.ON
         Assert.Equal(1, Page(&HC0)(0))
         Assert.Equal(Tallerix.OutStatus.ON, dev.OutputStatus)
     End Sub
 
-    <Fact> Sub L11_ErrorLogEntryWrittenAndCleared()
+    <Fact> Sub ErrorLogEntryWrittenAndCleared()
         dev.Errors(2) = "E12 no SIM"
         Assert.Equal("E12 no SIM", dev.Errors(2))
         Assert.Equal("E12 no SIM", Text(&HD00))
@@ -154,13 +154,13 @@ Public Class TallerixTests
         Assert.Equal(New Byte(63) {}, Page(&HD00))
     End Sub
 
-    <Fact> Sub L12_Status()
+    <Fact> Sub StatusGivesTheSignal()
         Dim report(64) As Byte
         report(7) = 3 : report(8) = 1
         Assert.Equal(3, Status(report).Signal)
     End Sub
 
-    <Fact> Sub L13_ResetAndApply()
+    <Fact> Sub ResetAndApply()
         Assert.True(dev.Reset())
         Assert.True(dev.Apply())
     End Sub

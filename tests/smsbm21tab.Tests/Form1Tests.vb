@@ -1,7 +1,7 @@
 Imports System.Text
 
 ''' <summary>
-''' The program's jobs, each through Form1 over the emulated device.
+''' What the program does, each through Form1 over the emulated device.
 ''' </summary>
 Public Class Form1Tests
 
@@ -13,7 +13,7 @@ Public Class Form1Tests
         Encoding.ASCII.GetBytes(text).CopyTo(data, address)
     End Sub
 
-    <Fact> Sub A1_StartsInTheSavedLanguageWithoutDevice()
+    <Fact> Sub StartsInTheSavedLanguageWithoutDevice()
         Using s As New Session(plugged:=False, language:="/de")
             Assert.Equal("TALLERIX USB MANAGER", s.Form.Text)
             Assert.Equal("&Datei", s.Form.menuFile.Text)
@@ -22,7 +22,7 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A1_ProgramStartedWithDeKeepsGerman()
+    <Fact> Sub ProgramStartedWithDeKeepsGerman()
         ' The settings of the program itself, kept under its company's folder.
         Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "TALLERIX")
         Dim start As Date = Now.AddSeconds(-1)
@@ -37,7 +37,7 @@ Public Class Form1Tests
         Assert.True(saved())
     End Sub
 
-    <Fact> Sub A2_PlugReadsEverySettingUnplugHidesThePanel()
+    <Fact> Sub PlugReadsEverySettingUnplugHidesThePanel()
         Using s As New Session()
             Assert.Equal("0000", s.Form.PasswordTextbox1.Text)
             Dim data As Byte() = File.ReadAllBytes(s.Image)
@@ -73,7 +73,7 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A3_StatusBarTemperaturesAndImei()
+    <Fact> Sub StatusBarTemperaturesAndImei()
         Using s As New Session()
             Dim report(64) As Byte
             report(1) = Asc("+") : report(2) = 21 : report(3) = 5
@@ -102,7 +102,7 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A4_UpdateWritesTheEditsAndBothLists()
+    <Fact> Sub UpdateWritesTheEditsAndBothLists()
         Using s As New Session()
             With s.Form
                 .PasswordTextbox1.Text = "ab12"
@@ -127,7 +127,7 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A4_RelayMode3WithoutTemperatureModeIsRefused()
+    <Fact> Sub RelayMode3WithoutTemperatureModeIsRefused()
         Using s As New Session()
             Dim before As Byte() = s.Page(0)
             s.Form.ComboBoxRmode.SelectedIndex = 3
@@ -138,7 +138,7 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A5_ReloadReadsTheChangedImage()
+    <Fact> Sub ReloadReadsTheChangedImage()
         Using s As New Session()
             Dim data As Byte() = File.ReadAllBytes(s.Image)
             Poke(data, 0, "zz99")
@@ -149,7 +149,7 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A6_SaveWritesTheImageToAFile()
+    <Fact> Sub SaveWritesTheImageToAFile()
         Using s As New Session()
             s.FileName = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".bin")
             s.Form.RadioButton5.Checked = True
@@ -162,7 +162,7 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A7_LoadWritesAFileIntoTheDeviceAndRefusesAWrongLength()
+    <Fact> Sub LoadWritesAFileIntoTheDeviceAndRefusesAWrongLength()
         Using s As New Session()
             Dim data As Byte() = File.ReadAllBytes(s.Image)
             Poke(data, 0, "cf01")
@@ -184,7 +184,7 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A8_FactorySettingsRestoreTheDefaults()
+    <Fact> Sub FactorySettingsRestoreTheDefaults()
         Using s As New Session()
             Dim factory As Byte() = File.ReadAllBytes(s.Image)
             Dim data As Byte() = factory.ToArray()
@@ -200,7 +200,7 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A9_ResetKeepsTheDeviceAttached()
+    <Fact> Sub ResetKeepsTheDeviceAttached()
         Using s As New Session()
             s.Form.RadioButton5.Checked = True
             s.Form.ButtonReset.PerformClick()
@@ -208,7 +208,7 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A10_ItalianMenuSwitchesEveryTextAndIsKept()
+    <Fact> Sub ItalianMenuSwitchesEveryTextAndIsKept()
         Using s As New Session(plugged:=False)
             Assert.Equal("&File", s.Form.menuFile.Text)
             s.Form.ItToolStripMenuItem.PerformClick()
@@ -220,7 +220,7 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A11_AdministratorsAddedThroughTheDialogAtMostSix()
+    <Fact> Sub AdministratorsAddedThroughTheDialogAtMostSix()
         Using s As New Session()
             Dim list As NumberList = s.Form.NumberList1
             Dim changes As Integer
@@ -244,7 +244,7 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A12_RingUsersAddedThroughTheDialogDuplicatesRefused()
+    <Fact> Sub RingUsersAddedThroughTheDialogDuplicatesRefused()
         Using s As New Session()
             s.Form.RMODE = 1
             s.Form.RadioButton3.Checked = True
@@ -265,7 +265,7 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A13_TabsCreditModeCalibrationAndPassword()
+    <Fact> Sub TabsCreditModeCalibrationAndPassword()
         Using s As New Session()
             With s.Form
                 .RadioButton2.Checked = True
@@ -283,7 +283,7 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A14_PrintPrintsTheWindowLandscape()
+    <Fact> Sub PrintPrintsTheWindowLandscape()
         Using s As New Session(plugged:=False)
             ' The PDF printer of .ci/run writes each job into ~/PDF.
             Dim folder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
@@ -310,7 +310,7 @@ Public Class Form1Tests
                                             End Function).ToArray()
     End Function
 
-    <Fact> Sub A15_ContentsOpensTheManual()
+    <Fact> Sub ContentsOpensTheManual()
         Using s As New Session(plugged:=False)
             ' Throws where the manual can't be started from the program's folder.
             s.Form.menuContents.PerformClick()
@@ -319,7 +319,7 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A16_FirmwareUpdateStartsTheFlasher()
+    <Fact> Sub FirmwareUpdateStartsTheFlasher()
         Using s As New Session(plugged:=False)
             s.Form.menuUpdate.PerformClick()
             Assert.True(s.Pump(Function() Started("HIDBootLoader.exe").Length > 0))
@@ -327,14 +327,14 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    <Fact> Sub A17_CheckForUpdatesOutsideClickOnceDoesNothing()
+    <Fact> Sub CheckForUpdatesOutsideClickOnceDoesNothing()
         Using s As New Session(plugged:=False)
             s.Form.ToolStripMenuItem1.PerformClick()
             Assert.False(s.Pump(Function() s.Dialogs.Count > 0, 1))
         End Using
     End Sub
 
-    <Fact> Sub A18_AboutOpens()
+    <Fact> Sub AboutOpens()
         Using s As New Session(plugged:=False)
             s.Form.AboutToolStripMenuItem.PerformClick()
             Assert.True(s.Dialogs.Count > 0)

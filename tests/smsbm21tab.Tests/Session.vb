@@ -4,7 +4,7 @@ Imports System.Text
 
 ''' <summary>
 ''' Form1 shown as the program shows it, over an emulated device whose image starts as a copy of
-''' factorydefault.bin. Dialogs the jobs open are answered from here: a file dialog gets FileName, the
+''' factorydefault.bin. Dialogs the tests open are answered from here: a file dialog gets FileName, the
 ''' user dialog gets Phone (number and name), a dialog with the button Press has it pressed, the others
 ''' are closed; each caption is kept in Dialogs.
 ''' </summary>
